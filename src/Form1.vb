@@ -342,7 +342,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem1.Click
         MsgBox("Frequency Display is a Heads up Display tool from FENRARIX ... " & vbCrLf _
         & "Your donations will be used to support Ham software projects " & vbCrLf _
         & "and the San Diego DX Club." & vbCrLf & vbCrLf _
@@ -350,7 +350,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub DonateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DonateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DonateToolStripMenuItem1.Click
         System.Diagnostics.Process.Start("https://www.paypal.com/cgi-bin/webscr?cmd=_donations&business=donations%40mail%2eexample&lc=US&item_name=FENRARIX%20SoftStuff&currency_code=USD&bn=PP%2dDonationsBF%3abtn_donateCC_LG%2egif%3aNonHosted")
     End Sub
 
