@@ -121,4 +121,17 @@ Public Class DisplayTests
                  Return 0
              End Function)
     End Sub
+
+    <Fact>
+    Sub SavedSettingsComeBackAndUnchosenOnesKeepTheirValue()
+        OnUi(Function(f)
+                 Dim background As Color = Global.UDPDisplay.My.Settings.Fcolor2
+                 Global.UDPDisplay.My.Settings.SerialOption = False
+                 Global.UDPDisplay.My.Settings.Save()
+                 Global.UDPDisplay.My.Settings.Reload()
+                 Assert.False(Global.UDPDisplay.My.Settings.SerialOption)
+                 Assert.Equal(background, Global.UDPDisplay.My.Settings.Fcolor2)
+                 Return 0
+             End Function)
+    End Sub
 End Class
