@@ -66,8 +66,8 @@ Friend Module Display
     End Function
 
     ''' <summary>The Log Data window, opened from Setup > Log Data when it is not open.</summary>
-    Function LogData(ByVal main As Form1) As Form2
-        If Not Application.OpenForms.OfType(Of Form2)().Any() Then main.MoreToolStripMenuItem.PerformClick()
+    Function LogData(ByVal form As Form1) As Form2
+        If Not Application.OpenForms.OfType(Of Form2)().Any() Then form.MoreToolStripMenuItem.PerformClick()
         Return Application.OpenForms.OfType(Of Form2)().Single()
     End Function
 End Module
