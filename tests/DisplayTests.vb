@@ -1,4 +1,3 @@
-
 Public Class DisplayTests
 
     <Fact>
@@ -60,7 +59,6 @@ Public Class DisplayTests
     <InlineData("IARU", True, "X9", " K1ABC _ 1 _ 2 _ MA")>
     <InlineData("DX", False, "", " K1ABC _ 100")>
     Sub ContestDecidesExchangeLineButNotHeader(ByVal contest As String, ByVal serial As Boolean, ByVal exchange As String, ByVal line As String)
-        OnUi(Function(f) LogData(f))
         SetSerial(serial)
         Send(Contact(contest, exchange))
         OnUi(Function(f)
