@@ -65,9 +65,9 @@ Public Class Form1
             While True
                 Dim buffer() As Byte = udp.Receive(endpoint)
                 ' Invoke runs AddFreq on the UI thread and blocks this thread until it returns. An
-                ' exception in AddFreq, such as malformed XML, is rethrown here, so the Catch
-                ' closes the socket and no more packets are read. Bytes outside ASCII decode as
-                ' "?".
+                ' exception in AddFreq is rethrown here, so the Catch closes the socket and no more
+                ' packets are read; AddFreq itself skips a packet that is not well-formed XML.
+                ' Bytes outside ASCII decode as "?".
                 Me.Invoke(safeAddFreq, System.Text.Encoding.ASCII.GetString(buffer))
             End While
         Catch ex As Exception
@@ -88,7 +88,11 @@ Public Class Form1
         Dim xmlDoc As XmlDocument = New XmlDocument()
         ' With no resolver, external DTDs and entities in a packet are not fetched.
         xmlDoc.XmlResolver = Nothing
-        xmlDoc.Load(sr)
+        Try
+            xmlDoc.Load(sr)
+        Catch ex As XmlException
+            Exit Sub
+        End Try
 
         Dim myReader As New XmlNodeReader(xmlDoc)
 

@@ -41,7 +41,9 @@ Friend Module Display
         Assert.True(Handled(packet, 5000), "no answer to " & packet)
     End Sub
 
-    Private Function Handled(ByVal packet As String, ByVal wait As Integer) As Boolean
+    ''' <summary>Sends one packet and tells whether AddFreq wrote the data stream within wait ms.</summary>
+    Function Handled(ByVal packet As String, ByVal wait As Integer) As Boolean
+        OnUi(Function(f) 0) ' shows Form1 first when no test has
         main.Invoke(Sub() main.TextBox2.Clear())
         Using udp As New UdpClient()
             Dim bytes() As Byte = System.Text.Encoding.ASCII.GetBytes(packet)

@@ -2,6 +2,8 @@ Public Class DisplayTests
 
     <Fact>
     Sub RadioInfoShowsFrequencyLabelModeAndDataStream()
+        ' A packet that is not well-formed XML is skipped, and the next one is still shown.
+        Assert.False(Handled("<RadioInfo><Freq>1402600", 300))
         Send(RadioInfo("1402500", "1402500"))
         OnUi(Function(f)
                  Assert.Equal("14.025.00", f.textBox.Text)
