@@ -164,6 +164,7 @@ Public Class Form1
 
                         If myReader.Name = "contestname" Then contname = myReader.ReadElementContentAsString()
                         If myReader.Name = "timestamp" Then timestamp = myReader.ReadElementContentAsString()
+                        If myReader.Name = "band" Then band = myReader.ReadElementContentAsString()
                         If myReader.Name = "rxfreq" Then
                             f = myReader.ReadElementContentAsString()
                             If f.Length = 6 Then disp1 = Mid(f, 1, 1) & "." & Mid(f, 2, 3) & "." & Mid(f, 5, 2)
