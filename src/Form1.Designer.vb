@@ -28,7 +28,7 @@ Partial Class Form1
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
-        Me.FontToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SetupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FontFaceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FontColorToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.BackgroundToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -100,21 +100,21 @@ Partial Class Form1
         'MenuStrip1
         '
         Me.MenuStrip1.BackColor = System.Drawing.Color.SteelBlue
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetupToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(364, 24)
         Me.MenuStrip1.TabIndex = 15
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'FontToolStripMenuItem
+        'SetupToolStripMenuItem
         '
-        Me.FontToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontFaceToolStripMenuItem, Me.FontColorToolStripMenuItem1, Me.BackgroundToolStripMenuItem, Me.ToolStripTextBox1, Me.ToolStripMenuItem1, Me.MoreToolStripMenuItem, Me.DonateToolStripMenuItem1, Me.AboutToolStripMenuItem1})
-        Me.FontToolStripMenuItem.Font = New System.Drawing.Font("Arial Narrow", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FontToolStripMenuItem.ForeColor = System.Drawing.SystemColors.ActiveCaption
-        Me.FontToolStripMenuItem.Name = "FontToolStripMenuItem"
-        Me.FontToolStripMenuItem.Size = New System.Drawing.Size(43, 20)
-        Me.FontToolStripMenuItem.Text = "Setup"
+        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontFaceToolStripMenuItem, Me.FontColorToolStripMenuItem1, Me.BackgroundToolStripMenuItem, Me.ToolStripTextBox1, Me.ToolStripMenuItem1, Me.MoreToolStripMenuItem, Me.DonateToolStripMenuItem1, Me.AboutToolStripMenuItem1})
+        Me.SetupToolStripMenuItem.Font = New System.Drawing.Font("Arial Narrow", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SetupToolStripMenuItem.ForeColor = System.Drawing.SystemColors.ActiveCaption
+        Me.SetupToolStripMenuItem.Name = "SetupToolStripMenuItem"
+        Me.SetupToolStripMenuItem.Size = New System.Drawing.Size(43, 20)
+        Me.SetupToolStripMenuItem.Text = "Setup"
         '
         'FontFaceToolStripMenuItem
         '
@@ -252,7 +252,7 @@ Partial Class Form1
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents FontToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FontFaceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FontColorToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BackgroundToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

@@ -34,7 +34,7 @@ Public Class Form1
         Label1.BackColor = My.Settings.Rcolor1
         Label2.BackColor = My.Settings.Rcolor1
         MenuStrip1.BackColor = My.Settings.Rcolor1
-        FontToolStripMenuItem.BackColor = My.Settings.Rcolor1
+        SetupToolStripMenuItem.BackColor = My.Settings.Rcolor1
     End Sub
 
 
@@ -343,7 +343,7 @@ Public Class Form1
             TextBox1.BackColor = Rcolor1.Color
             Label2.BackColor = Rcolor1.Color
             MenuStrip1.BackColor = Rcolor1.Color
-            FontToolStripMenuItem.BackColor = Rcolor1.Color
+            SetupToolStripMenuItem.BackColor = Rcolor1.Color
         End If
     End Sub
 

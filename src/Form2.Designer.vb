@@ -26,7 +26,7 @@ Partial Class Form2
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.MenuStrip2 = New System.Windows.Forms.MenuStrip
-        Me.FontFaceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SetupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FontFaceToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.FontColorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.BackgroundToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
@@ -82,22 +82,22 @@ Partial Class Form2
         'MenuStrip2
         '
         Me.MenuStrip2.BackColor = System.Drawing.Color.SteelBlue
-        Me.MenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontFaceToolStripMenuItem})
+        Me.MenuStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SetupToolStripMenuItem})
         Me.MenuStrip2.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip2.Name = "MenuStrip2"
         Me.MenuStrip2.Size = New System.Drawing.Size(454, 24)
         Me.MenuStrip2.TabIndex = 3
         Me.MenuStrip2.Text = "MenuStrip2"
         '
-        'FontFaceToolStripMenuItem
+        'SetupToolStripMenuItem
         '
-        Me.FontFaceToolStripMenuItem.BackColor = System.Drawing.Color.SteelBlue
-        Me.FontFaceToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontFaceToolStripMenuItem1, Me.FontColorToolStripMenuItem, Me.BackgroundToolStripMenuItem1, Me.SerialToolStripMenuItem, Me.SaveLocationToolStripMenuItem})
-        Me.FontFaceToolStripMenuItem.Font = New System.Drawing.Font("Arial Narrow", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.FontFaceToolStripMenuItem.ForeColor = System.Drawing.SystemColors.ActiveCaption
-        Me.FontFaceToolStripMenuItem.Name = "FontFaceToolStripMenuItem"
-        Me.FontFaceToolStripMenuItem.Size = New System.Drawing.Size(42, 20)
-        Me.FontFaceToolStripMenuItem.Text = "Setup"
+        Me.SetupToolStripMenuItem.BackColor = System.Drawing.Color.SteelBlue
+        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontFaceToolStripMenuItem1, Me.FontColorToolStripMenuItem, Me.BackgroundToolStripMenuItem1, Me.SerialToolStripMenuItem, Me.SaveLocationToolStripMenuItem})
+        Me.SetupToolStripMenuItem.Font = New System.Drawing.Font("Arial Narrow", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SetupToolStripMenuItem.ForeColor = System.Drawing.SystemColors.ActiveCaption
+        Me.SetupToolStripMenuItem.Name = "SetupToolStripMenuItem"
+        Me.SetupToolStripMenuItem.Size = New System.Drawing.Size(42, 20)
+        Me.SetupToolStripMenuItem.Text = "Setup"
         '
         'FontFaceToolStripMenuItem1
         '
@@ -241,7 +241,7 @@ Partial Class Form2
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents MenuStrip2 As System.Windows.Forms.MenuStrip
-    Friend WithEvents FontFaceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FontFaceToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FontColorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label4 As System.Windows.Forms.Label
