@@ -32,10 +32,10 @@ Partial Class Form1
         Me.FontFaceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.FontColorToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.BackgroundToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripTextBox1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DisplayOptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MainSubToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ActiveOnlyToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OtherColorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MoreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.DonateToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
@@ -109,7 +109,7 @@ Partial Class Form1
         '
         'SetupToolStripMenuItem
         '
-        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontFaceToolStripMenuItem, Me.FontColorToolStripMenuItem1, Me.BackgroundToolStripMenuItem, Me.ToolStripTextBox1, Me.ToolStripMenuItem1, Me.MoreToolStripMenuItem, Me.DonateToolStripMenuItem1, Me.AboutToolStripMenuItem1})
+        Me.SetupToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FontFaceToolStripMenuItem, Me.FontColorToolStripMenuItem1, Me.BackgroundToolStripMenuItem, Me.DisplayOptionsToolStripMenuItem, Me.OtherColorToolStripMenuItem, Me.MoreToolStripMenuItem, Me.DonateToolStripMenuItem1, Me.AboutToolStripMenuItem1})
         Me.SetupToolStripMenuItem.Font = New System.Drawing.Font("Arial Narrow", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SetupToolStripMenuItem.ForeColor = System.Drawing.SystemColors.ActiveCaption
         Me.SetupToolStripMenuItem.Name = "SetupToolStripMenuItem"
@@ -134,12 +134,12 @@ Partial Class Form1
         Me.BackgroundToolStripMenuItem.Size = New System.Drawing.Size(140, 22)
         Me.BackgroundToolStripMenuItem.Text = "Background"
         '
-        'ToolStripTextBox1
+        'DisplayOptionsToolStripMenuItem
         '
-        Me.ToolStripTextBox1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MainSubToolStripMenuItem, Me.ActiveOnlyToolStripMenuItem})
-        Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
-        Me.ToolStripTextBox1.Size = New System.Drawing.Size(140, 22)
-        Me.ToolStripTextBox1.Text = "Display Options"
+        Me.DisplayOptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MainSubToolStripMenuItem, Me.ActiveOnlyToolStripMenuItem})
+        Me.DisplayOptionsToolStripMenuItem.Name = "DisplayOptionsToolStripMenuItem"
+        Me.DisplayOptionsToolStripMenuItem.Size = New System.Drawing.Size(140, 22)
+        Me.DisplayOptionsToolStripMenuItem.Text = "Display Options"
         '
         'MainSubToolStripMenuItem
         '
@@ -153,11 +153,11 @@ Partial Class Form1
         Me.ActiveOnlyToolStripMenuItem.Size = New System.Drawing.Size(122, 22)
         Me.ActiveOnlyToolStripMenuItem.Text = "Active Only"
         '
-        'ToolStripMenuItem1
+        'OtherColorToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(140, 22)
-        Me.ToolStripMenuItem1.Text = "Other Color"
+        Me.OtherColorToolStripMenuItem.Name = "OtherColorToolStripMenuItem"
+        Me.OtherColorToolStripMenuItem.Size = New System.Drawing.Size(140, 22)
+        Me.OtherColorToolStripMenuItem.Text = "Other Color"
         '
         'MoreToolStripMenuItem
         '
@@ -257,8 +257,8 @@ Partial Class Form1
     Friend WithEvents FontColorToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BackgroundToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OtherColorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DisplayOptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MainSubToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ActiveOnlyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox

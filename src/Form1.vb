@@ -308,7 +308,7 @@ Public Class Form1
 #End Region
 
 
-    Private Sub ColorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontFaceToolStripMenuItem.Click
+    Private Sub FontFaceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontFaceToolStripMenuItem.Click
         If Font1.ShowDialog() = DialogResult.OK Then
             My.Settings.Font1 = Font1.Font
             textBox.Font = Font1.Font
@@ -316,7 +316,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ColorToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontColorToolStripMenuItem1.Click
+    Private Sub FontColorToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontColorToolStripMenuItem1.Click
         If Fcolor1.ShowDialog() = DialogResult.OK Then
             My.Settings.Fcolor1 = Fcolor1.Color
             textBox.ForeColor = Fcolor1.Color
@@ -336,7 +336,7 @@ Public Class Form1
     ''' These controls must match the ones coloured from Rcolor1 in Form1_Load, or the restored
     ''' colours differ from the chosen ones.
     ''' </summary>
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub OtherColorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherColorToolStripMenuItem.Click
         If Rcolor1.ShowDialog() = DialogResult.OK Then
             My.Settings.Rcolor1 = Rcolor1.Color
             Label1.BackColor = Rcolor1.Color
