@@ -31,7 +31,7 @@ Public Class Form2
     ''' Position is stored on every close, which overwrites any position stored earlier from the
     ''' menu.
     ''' </summary>
-    Private Sub receiver_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form2_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         My.Settings.Location2 = Me.Location
     End Sub
 
