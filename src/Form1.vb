@@ -83,8 +83,7 @@ Public Class Form1
 
     Private Sub AddFreq(ByVal [text] As String)
 
-        Dim myString As String = [text]
-        Dim sr As New StringReader(myString)
+        Dim sr As New StringReader([text])
         Dim xmlDoc As XmlDocument = New XmlDocument()
         ' With no resolver, external DTDs and entities in a packet are not fetched.
         xmlDoc.XmlResolver = Nothing
